@@ -482,7 +482,7 @@ Public Class Main_Frm
 
                     '/////////////////////////////////////////// ACTION VISIBLE //////////////////////////
                     '// REMISE DES FICHIERS DANS LE COMBOBOX
-                    ListSong_Lsb.Items.Add(videoSong)
+                    ListSong_Lsb.Items.Add(videoSong.Name)
                     '/////////////////////////////////////////////////////////////////////////////////////////////
 
 
@@ -536,9 +536,8 @@ Public Class Main_Frm
                 NumSong = 0
             End If
 
-            ' The item is the FileInfo added by ChargeRepSong, and its ToString is joined to the
-            ' folder text. It must therefore give the name relative to RepSongSelect_Txt, not a
-            ' full path.
+            ' The item is the file name added by ChargeRepSong, joined to the folder text. It must
+            ' therefore be the name relative to RepSongSelect_Txt, not a full path.
             axPlayerWMP.URL = RepSongSelect_Txt.Text & "\" & ListSong_Lsb.Items().Item(NumSong).ToString()
 
             '/////////////////////////////////////////////////////////////////////////////////////////////
