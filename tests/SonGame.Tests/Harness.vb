@@ -31,7 +31,7 @@ Public MustInherit Class FormTest
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form In Started
             Player(form).controls.stop()
-            form.Close()
+            If Not form.IsDisposed Then form.Close()
             form.Dispose()
         Next
         Started.Clear()
@@ -95,6 +95,13 @@ Friend Module Harness
         Return StartForm()
     End Function
 
+    ''' <summary>The player's states, from now on, as its PlayStateChange events give them.</summary>
+    Friend Function StatesOf(form As Main_Frm) As List(Of Integer)
+        Dim states As New List(Of Integer)
+        AddHandler Player(form).PlayStateChange, Sub(state As Integer) states.Add(state)
+        Return states
+    End Function
+
     Friend Function Player(form As Main_Frm) As WMPLib.WindowsMediaPlayer
         Return CType(GetType(Main_Frm).GetField("_axPlayerWMP", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), WMPLib.WindowsMediaPlayer)
     End Function
@@ -102,6 +109,15 @@ Friend Module Harness
     ''' <summary>The URL the player is given for this row of the list.</summary>
     Friend Function UrlOfRow(form As Main_Frm, row As Integer) As String
         Return form.RepSongSelect_Txt.Text & "\" & form.ListSong_Lsb.Items(row).ToString()
+    End Function
+
+    Friend Function PumpUntil(done As Func(Of Boolean), milliseconds As Integer) As Boolean
+        Dim until = DateTime.Now.AddMilliseconds(milliseconds)
+        Do Until done() OrElse DateTime.Now > until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return done()
     End Function
 
     Friend Sub Pump(milliseconds As Integer)
