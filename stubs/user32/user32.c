@@ -39,21 +39,32 @@ static KeySym keysym_of(int vKey)
     return NoSymbol;
 }
 
-short GetAsyncKeyState(int vKey)
+/* Whether a key that gives this keysym, at any level, is down: the keypad's "." gives KP_Decimal
+ * only with NumLock, and another keycode may give it too. */
+static int keysym_down(KeySym sym)
 {
     char keys[32];
+    int min, max, per, code, level, down = 0;
+    KeySym *map;
+
+    XQueryKeymap(display, keys);
+    XDisplayKeycodes(display, &min, &max);
+    map = XGetKeyboardMapping(display, min, max - min + 1, &per);
+    for (code = min; code <= max && !down; code++)
+        for (level = 0; level < per; level++)
+            if (map[(code - min) * per + level] == sym && (keys[code / 8] >> (code % 8)) & 1)
+                down = 1;
+    XFree(map);
+    return down;
+}
+
+short GetAsyncKeyState(int vKey)
+{
     KeySym sym = keysym_of(vKey);
-    KeyCode code;
-    int down;
 
     if (sym == NoSymbol || (!display && !(display = XOpenDisplay(NULL))))
         return 0;
-    code = XKeysymToKeycode(display, sym);
-    if (!code)
-        return 0;
-    XQueryKeymap(display, keys);
-    down = (keys[code / 8] >> (code % 8)) & 1;
-    if (!down) {
+    if (!keysym_down(sym)) {
         was_down[vKey] = 0;
         return 0;
     }
