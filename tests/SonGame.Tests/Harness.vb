@@ -35,6 +35,10 @@ Public MustInherit Class FormTest
             form.Dispose()
         Next
         Started.Clear()
+        For Each folder In Folders
+            Directory.Delete(folder, True)
+        Next
+        Folders.Clear()
         File.Delete(StartTxt)
         File.Delete(ErrorLog)
     End Sub
@@ -44,6 +48,7 @@ End Class
 Friend Module Harness
 
     Friend ReadOnly Started As New List(Of Main_Frm)
+    Friend ReadOnly Folders As New List(Of String)
 
     Friend ReadOnly Property Settings As Global.SonGame.My.MySettings
         Get
@@ -58,6 +63,7 @@ Friend Module Harness
     Friend Function FolderWith(milliseconds As Integer, ParamArray names() As String) As String
         Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(folder)
+        Folders.Add(folder)
         For Each name In names
             If name.ToLower().EndsWith(".wav") Then
                 WriteWav(Path.Combine(folder, name), milliseconds)
@@ -121,11 +127,7 @@ Friend Module Harness
     End Function
 
     Friend Sub Pump(milliseconds As Integer)
-        Dim until = DateTime.Now.AddMilliseconds(milliseconds)
-        Do
-            Application.DoEvents()
-            Thread.Sleep(10)
-        Loop While DateTime.Now < until
+        PumpUntil(Function() False, milliseconds)
     End Sub
 
     Friend Sub ClickRow(form As Main_Frm, row As Integer)
