@@ -177,7 +177,7 @@ Public Class Main_Frm
         LangEN_Btn.Visible = False
 
         '// CRÉATION DU FICHIER "START.TXT"
-        File.Create(Application.StartupPath & "\" & "start.txt")
+        File.Create(Application.StartupPath & "\" & "start.txt").Close()
 
         '/////////////////////////////////////////////////////////////////////////////////////////////
 
@@ -222,7 +222,7 @@ Public Class Main_Frm
         LangEN_Btn.Visible = False
 
         '// CRÉATION DU FICHIER "START.TXT"
-        File.Create(Application.StartupPath & "\" & "start.txt")
+        File.Create(Application.StartupPath & "\" & "start.txt").Close()
 
         '/////////////////////////////////////////////////////////////////////////////////////////////
 

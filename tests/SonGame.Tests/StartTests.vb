@@ -33,6 +33,7 @@ Public Class StartTests
         Assert.Equal({"a.wav"}, form.ListSong_Lsb.Items.Cast(Of String)())
         Assert.Equal(status, form.NbrSongCharger_Lbl.Text)
         Assert.True(File.Exists(StartTxt))
+        File.OpenWrite(StartTxt).Close()
     End Sub
 
     <Fact>
