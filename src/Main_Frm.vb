@@ -415,9 +415,9 @@ Public Class Main_Frm
             '/////////////////////////////////////////////////////////////////////////////////////////////
             '/////////////////////////////////////////// VARIABLES ///////////////////////////////////////
             'Déclaration interne de la variable dossier...
-            Dim dirapplisongsFO As DirectoryInfo
+            Dim dirSongs As DirectoryInfo
             Dim fichierSong As FileInfo()
-            Dim videoSong As FileInfo
+            Dim fileSong As FileInfo
 
             Dim ExtensionSong As String
             Dim FichierNomSong As String
@@ -452,17 +452,17 @@ Public Class Main_Frm
 
             '/////////////////////////////////////////////////////////////////////////////////////////////
             '/////////////////////////////////////////// ACTION VARIABLE /////////////////////////////////
-            dirapplisongsFO = New DirectoryInfo(RepSongSelect_Txt.Text)
+            dirSongs = New DirectoryInfo(RepSongSelect_Txt.Text)
 
             '// FICHIERS DU JEU
-            fichierSong = dirapplisongsFO.GetFiles
+            fichierSong = dirSongs.GetFiles
 
             '/////////////////////////////////////////// CONDITION ///////////////////////////////////////
-            For Each videoSong In fichierSong
+            For Each fileSong In fichierSong
                 ' Files come in the order GetFiles returns them, unsorted and from this folder
                 ' only. NumSong is a position in this order, so a saved index can point to another
                 ' track once the folder's contents change.
-                FichierNomSong = videoSong.ToString
+                FichierNomSong = fileSong.ToString
                 If FichierNomSong.LastIndexOf(".") >= 0 Then
                     ' The extension runs from the last dot to the end. For "a.b.mp3", LastIndexOf
                     ' is 3 and the length is 7, so Substring(3, 4) gives ".mp3".
@@ -482,7 +482,7 @@ Public Class Main_Frm
 
                     '/////////////////////////////////////////// ACTION VISIBLE //////////////////////////
                     '// REMISE DES FICHIERS DANS LE COMBOBOX
-                    ListSong_Lsb.Items.Add(videoSong.Name)
+                    ListSong_Lsb.Items.Add(fileSong.Name)
                     '/////////////////////////////////////////////////////////////////////////////////////////////
 
 
