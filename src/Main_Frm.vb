@@ -989,11 +989,10 @@ Public Class Main_Frm
 
         '/////////////////////////////////////////////////////////////////////////////////////////////
         '/////////////////////////////////////////// ACTION VARIABLE /////////////////////////////////
-        ' On ajuste NumSong avec indexSong
-        Dim indexSong As Integer = ListSong_Lsb.SelectedIndex
+        ' On ajuste NumSong avec l'index choisi
         ' SelectedIndex is -1 when the click selects nothing. PlayCurrentSong does not correct
         ' negative values, so that case ends in its catch.
-        NumSong = indexSong
+        NumSong = ListSong_Lsb.SelectedIndex
 
         '/////////////////////////////////////////////////////////////////////////////////////////////
         '/////////////////////////////////////////// ACTION VARIABLE /////////////////////////////////
